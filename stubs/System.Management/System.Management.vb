@@ -1,0 +1,67 @@
+' Stand-in for Windows' WMI (System.Management), which Mono does not implement. It answers
+' "SELECT * FROM <class>" in the root\CIMV2 scope with the instances listed in <class>.tsv in the
+' folder that the environment variable WMI_DATA names: a header line of property names, then one
+' tab-separated line per instance.
+Imports System.IO
+Imports System.Text.RegularExpressions
+
+Namespace System.Management
+
+    Public Class ManagementObjectSearcher
+        Private ReadOnly scope As String
+        Private ReadOnly queryString As String
+
+        Public Sub New(ByVal scope As String, ByVal queryString As String)
+            Me.scope = scope
+            Me.queryString = queryString
+        End Sub
+
+        Public Function [Get]() As ManagementObjectCollection
+            If Not String.Equals(scope, "root\CIMV2", StringComparison.OrdinalIgnoreCase) Then
+                Throw New ManagementException("Invalid namespace")
+            End If
+            Dim query As Match = Regex.Match(queryString, "^\s*SELECT\s+\*\s+FROM\s+(\w+)\s*$", RegexOptions.IgnoreCase)
+            If Not query.Success Then Throw New ManagementException("Invalid query")
+            Dim dataFile As String = Path.Combine(If(Environment.GetEnvironmentVariable("WMI_DATA"), ""), query.Groups(1).Value & ".tsv")
+            If Not File.Exists(dataFile) Then Throw New ManagementException("Invalid class")
+
+            Dim lines() As String = File.ReadAllLines(dataFile)
+            Dim names() As String = lines(0).Split(ControlChars.Tab)
+            Dim instances As New ManagementObjectCollection
+            For Each line As String In lines.Skip(1)
+                If line = "" Then Continue For
+                Dim values() As String = line.Split(ControlChars.Tab)
+                Dim instance As New ManagementObject
+                For i As Integer = 0 To names.Length - 1
+                    instance.properties(names(i)) = If(i < values.Length, values(i), Nothing)
+                Next
+                instances.Add(instance)
+            Next
+            Return instances
+        End Function
+    End Class
+
+    Public Class ManagementObjectCollection
+        Inherits List(Of ManagementObject)
+    End Class
+
+    Public Class ManagementObject
+        Friend ReadOnly properties As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+
+        Default Public ReadOnly Property Item(ByVal propertyName As String) As Object
+            Get
+                If Not properties.ContainsKey(propertyName) Then Throw New ManagementException("Not found")
+                Return properties(propertyName)
+            End Get
+        End Property
+    End Class
+
+    Public Class ManagementException
+        Inherits Exception
+
+        Public Sub New(ByVal message As String)
+            MyBase.New(message)
+        End Sub
+    End Class
+
+End Namespace
