@@ -29,11 +29,10 @@ Namespace System.Management
             Dim names() As String = lines(0).Split(ControlChars.Tab)
             Dim instances As New ManagementObjectCollection
             For Each line As String In lines.Skip(1)
-                If line = "" Then Continue For
                 Dim values() As String = line.Split(ControlChars.Tab)
                 Dim instance As New ManagementObject
                 For i As Integer = 0 To names.Length - 1
-                    instance.properties(names(i)) = If(i < values.Length, values(i), Nothing)
+                    instance.properties(names(i)) = values(i)
                 Next
                 instances.Add(instance)
             Next
