@@ -38,11 +38,17 @@ Public Class Form1
         If Not _driveletter.EndsWith(":") Then _driveletter &= ":"
 
         Dim hUSB As IntPtr
+        Dim tries As Integer = 0
             hUSB = CreateFile(_driveletter, GENERIC_READ, FILE_SHARE_READ, 0, OPEN_EXISTING, 0, 0)
-            Do Until hUSB <> INVALID_HANDLE_VALUE
+            ' The volume may stay busy for a moment after the write. It is tried for about two
+            ' seconds; if it still cannot be opened, it is left for the user to eject.
+            Do Until hUSB <> INVALID_HANDLE_VALUE Or tries = 20
+                System.Threading.Thread.Sleep(100)
+                tries += 1
                 hUSB = CreateFile(_driveletter, GENERIC_READ, FILE_SHARE_READ, 0, OPEN_EXISTING, 0, 0)
 
             Loop
+            If hUSB = INVALID_HANDLE_VALUE Then Exit Sub
             Dim dwBytesReturned As Integer = 0
             ' Eject takes no input or output buffers, so both sizes are zero and dwBytesReturned
             ' stays unused.
