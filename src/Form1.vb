@@ -335,12 +335,18 @@ Public Class Form1
 
 
             If queryObj("Caption") = "Anyka MMC card USB Device" Then
-                For Each drive In drives
-                    If drive.DriveType = DriveType.Removable Then
-                        unitdescription = drive.Name
+                ' Only a removable drive on one of this disk's own partitions is taken, so another
+                ' USB stick is never written to or ejected.
+                For Each partition As ManagementObject In queryObj.GetRelated("Win32_DiskPartition")
+                    For Each logicaldisk As ManagementObject In partition.GetRelated("Win32_LogicalDisk")
+                        For Each drive In drives
+                            If drive.DriveType = DriveType.Removable And drive.Name = logicaldisk("Name") & "\" Then
+                                unitdescription = drive.Name
 
 
-                    End If
+                            End If
+                        Next
+                    Next
                 Next
 
             End If

@@ -1,7 +1,7 @@
 ' Stand-in for Windows' WMI (System.Management), which Mono does not implement. It answers
 ' "SELECT * FROM <class>" in the root\CIMV2 scope with the instances listed in <class>.tsv in the
 ' folder that the environment variable WMI_DATA names: a header line of property names, then one
-' tab-separated line per instance.
+' tab-separated line per instance. GetRelated follows the association classes among those files.
 Imports System.IO
 Imports System.Text.RegularExpressions
 
@@ -24,7 +24,10 @@ Namespace System.Management
             If Not query.Success Then Throw New ManagementException("Invalid query")
             Dim dataFile As String = Path.Combine(If(Environment.GetEnvironmentVariable("WMI_DATA"), ""), query.Groups(1).Value & ".tsv")
             If Not File.Exists(dataFile) Then Throw New ManagementException("Invalid class")
+            Return ReadInstances(dataFile)
+        End Function
 
+        Friend Shared Function ReadInstances(ByVal dataFile As String) As ManagementObjectCollection
             Dim lines() As String = File.ReadAllLines(dataFile)
             Dim names() As String = lines(0).Split(ControlChars.Tab)
             Dim instances As New ManagementObjectCollection
@@ -53,6 +56,23 @@ Namespace System.Management
                 Return properties(propertyName)
             End Get
         End Property
+
+        ' An association class is a data file with Antecedent and Dependent columns, each holding
+        ' an instance's DeviceID. This returns the instances of relatedClass that any association
+        ' links to this instance.
+        Public Function GetRelated(ByVal relatedClass As String) As ManagementObjectCollection
+            Dim linked As New List(Of Object)
+            For Each dataFile As String In Directory.GetFiles(Environment.GetEnvironmentVariable("WMI_DATA"), "*.tsv")
+                For Each link As ManagementObject In ManagementObjectSearcher.ReadInstances(dataFile)
+                    If Not link.properties.ContainsKey("Antecedent") Then Exit For
+                    If link("Antecedent") = Me("DeviceID") Then linked.Add(link("Dependent"))
+                    If link("Dependent") = Me("DeviceID") Then linked.Add(link("Antecedent"))
+                Next
+            Next
+            Dim related As New ManagementObjectCollection
+            related.AddRange(New ManagementObjectSearcher("root\CIMV2", "SELECT * FROM " & relatedClass).Get().Where(Function(instance) linked.Contains(instance("DeviceID"))))
+            Return related
+        End Function
     End Class
 
     Public Class ManagementException
