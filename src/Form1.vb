@@ -357,13 +357,13 @@ Public Class Form1
             Exit Sub
         End If
 
-        Dim readfilename As String
+        Dim paramsfilename As String
         ' drive.Name has the form "E:\", so this gives "E:\params.txt". Its first character is
         ' also the letter passed to EjectUSB.
-        readfilename = unitdescription & "params.txt"
+        paramsfilename = unitdescription & "params.txt"
         Dim writefile As StreamWriter
         ' False means any existing params.txt is overwritten, not appended to.
-        writefile = My.Computer.FileSystem.OpenTextFileWriter(readfilename, False)
+        writefile = My.Computer.FileSystem.OpenTextFileWriter(paramsfilename, False)
 
         'write mode
         If Option6.Checked Then
