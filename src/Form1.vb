@@ -578,7 +578,7 @@ Public Class Form1
     ''' With RadioButton1 checked the interval boxes are disabled. Their text is still validated and
     ''' written by Button1_Click.
     ''' </summary>
-    Private Sub RadioButon1_CheckedChanged() Handles RadioButton1.CheckedChanged
+    Private Sub RadioButton1_CheckedChanged() Handles RadioButton1.CheckedChanged
         If Me.RadioButton1.Checked = True Then
             Me.TextBox1.Enabled = False
             Me.TextBox2.Enabled = False
