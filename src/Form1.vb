@@ -64,15 +64,12 @@ Public Class Form1
     ''' input or a missing device ends the click before any file is opened.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim filenumber As Integer
         Dim stringparam As String
         Dim unitdescription As String
         Dim i As Integer
-        Dim j As Integer
         Dim errorcase As Byte
         ' Each text box is checked whether or not it is enabled, so disabled boxes still need
         ' valid digits.
-        filenumber = FreeFile()
         errorcase = 0
         ' "none" means no device was found and is tested after the WMI search. A drive name cannot
         ' equal it.
