@@ -25,7 +25,7 @@ Public Class Form1
     ''' pattern matters to the Win32 call.
     ''' </summary>
     Private Const GENERIC_READ As Integer = &H80000000
-    Private Const GENERIC_WRITE As Integer = &H40000000L
+    Private Const GENERIC_WRITE As Integer = &H40000000
     Private Const IOCTL_STORAGE_EJECT_MEDIA As Integer = &H2D4808
     Public Const FILE_SHARE_READ As Integer = 1
     Public Const FILE_SHARE_WRITE As Integer = 2
