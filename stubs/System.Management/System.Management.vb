@@ -22,10 +22,17 @@ Namespace System.Management
             End If
             Dim query As Match = Regex.Match(queryString, "^\s*SELECT\s+\*\s+FROM\s+(\w+)\s*$", RegexOptions.IgnoreCase)
             If Not query.Success Then Throw New ManagementException("Invalid query")
-            Dim dataFile As String = Path.Combine(If(Environment.GetEnvironmentVariable("WMI_DATA"), ""), query.Groups(1).Value & ".tsv")
+            Dim dataFile As String = Path.Combine(DataFolder, query.Groups(1).Value & ".tsv")
             If Not File.Exists(dataFile) Then Throw New ManagementException("Invalid class")
             Return ReadInstances(dataFile)
         End Function
+
+        ' The data files lie in the folder that WMI_DATA names, or else in the current one.
+        Friend Shared ReadOnly Property DataFolder As String
+            Get
+                Return If(Environment.GetEnvironmentVariable("WMI_DATA"), Directory.GetCurrentDirectory())
+            End Get
+        End Property
 
         Friend Shared Function ReadInstances(ByVal dataFile As String) As ManagementObjectCollection
             Dim lines() As String = File.ReadAllLines(dataFile)
@@ -62,7 +69,7 @@ Namespace System.Management
         ' links to this instance.
         Public Function GetRelated(ByVal relatedClass As String) As ManagementObjectCollection
             Dim linked As New List(Of Object)
-            For Each dataFile As String In Directory.GetFiles(Environment.GetEnvironmentVariable("WMI_DATA"), "*.tsv")
+            For Each dataFile As String In Directory.GetFiles(ManagementObjectSearcher.DataFolder, "*.tsv")
                 For Each link As ManagementObject In ManagementObjectSearcher.ReadInstances(dataFile)
                     If Not link.properties.ContainsKey("Antecedent") Then Exit For
                     If link("Antecedent") = Me("DeviceID") Then linked.Add(link("Dependent"))
